@@ -1,0 +1,163 @@
+Option Strict Off
+Option Explicit On 
+''' <summary>
+''' Form that shows a comma-separated sheet in a grid, starts the do-not-call wizard and saves the
+''' grid back to a file.
+''' </summary>
+Public Class displayWorksheet
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call
+
+    End Sub
+
+    Public WSinterface As New worksheetinterface
+    Private m_file As String
+
+    ''' <summary>
+    ''' Must be set before the form loads, because Load opens this path.
+    ''' </summary>
+    Public Property file() As Object
+        Set(ByVal value As Object)
+            m_file = value
+        End Set
+        Get
+            Return m_file
+        End Get
+    End Property
+    Private Sub displayWorksheet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim str As System.IO.StreamReader
+        Dim line As String
+        Dim words() As String
+        Dim nwords() As String
+        Dim col As Integer
+        Dim fstring As String
+        Dim lstring As String
+        Dim i As Integer
+        Dim word As String
+
+        Try
+            str = New System.IO.StreamReader(m_file)
+            ' Holds at most 256 fields per row, matching the 256 grid columns added below and the
+            ' cap of 256 fields per row.
+            ReDim nwords(255)
+            Me.Text = m_file + " - " + Application.ProductName
+
+
+            'add columns:
+            For i = 1 To 256
+                WSinterface.add_column(i)
+            Next i
+            Do
+                line = str.ReadLine
+                ' An empty line also compares equal to Nothing, so reading stops at the first
+                ' blank line as well as at end of file.
+                If line = Nothing Then Exit Do
+                words = Split(line, ",", -1)
+                col = 0
+
+                For i = 0 To UBound(words)
+
+                    If words(i).Length <> 0 Then
+                        fstring = words(i).Substring(0, 1)
+                        lstring = words(i).Substring(words(i).Length - 1, 1)
+                    Else
+                        fstring = Nothing
+                        lstring = Nothing
+                    End If
+                    ' A quoted field that held commas was split into pieces, so this piece is
+                    ' joined onto the next and checked again. col does not advance while joining.
+                    If fstring = Chr(34) And lstring <> Chr(34) Then
+                        words(i + 1) = words(i) + "," + words(i + 1)
+                    Else
+                        If fstring = Chr(34) Then
+                            ' Strips the outer quotes. For example, "a and b" become "a,b" and
+                            ' then a,b.
+                            nwords(col) = words(i).Substring(1, words(i).Length - 2)
+                        Else
+                            nwords(col) = words(i)
+                        End If
+                        word = Chr(34) & Chr(34)
+                        ' A doubled quote inside a field becomes a single quote.
+                        nwords(col) = nwords(col).Replace(word, Chr(34))
+                        col = col + 1
+                        If col = 256 Then Exit For
+                    End If
+                Next
+
+                WSinterface.add_row(nwords)
+
+            Loop Until line = Nothing
+
+            'Load datagrid:
+            str.Close()
+            WSinterface.link(DataGrid1, 255)
+        Catch e2 As Exception
+            MessageBox.Show(e2.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub displayWorksheet_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+
+    End Sub
+
+    Private Sub btnRemove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemove.Click
+        Dim options As New DNCoptionsAreaCodeCell
+        ' The wizard forms reach this grid through WShandle, so it is set before the first step
+        ' opens.
+        DNCspecs.WShandle = Me
+        options.Show()
+
+    End Sub
+
+    Public Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save.Click
+        If main.registered = False Then
+            MessageBox.Show("Sorry, only registered users can save changes.  Please register!", "Please Register!", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+
+        Dim temp3 As System.IO.StreamWriter
+        Dim count As Integer
+        Dim temp2 As DataTable
+        Dim temp As DataRow
+        Dim temp4 As String
+        Dim fileName As String
+        Dim r As Integer
+
+        SaveFileDialog1.Filter = "Comma Seperated Values (*.csv)|*.csv"
+        If SaveFileDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
+        fileName = SaveFileDialog1.FileName
+
+
+        Try
+            temp3 = New System.IO.StreamWriter(fileName)
+            temp2 = Me.DataGrid1.DataSource
+            For r = 0 To temp2.Rows.Count - 1
+                temp = temp2.Rows(r)
+                For count = 0 To temp2.Columns.Count - 1
+                    ' DBNull cells write nothing at all, not even a separator. Other cells are
+                    ' written quoted, each followed by a comma, so a, b gives "a","b",
+                    If IsDBNull(temp(count)) Then
+                        ' Do Nothing if neccessry
+                    Else
+                        temp4 = CStr(temp(count))
+                        temp3.Write(Chr(34) + temp4 + Chr(34) + ",")
+                    End If
+                Next
+                temp3.Write(vbCrLf)
+            Next
+            temp3.Close()
+        Catch e3 As Exception
+            MessageBox.Show(e3.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    Private Sub DataGrid1_Navigate(ByVal sender As Object, ByVal ne As System.Windows.Forms.NavigateEventArgs) Handles DataGrid1.Navigate
+
+    End Sub
+End Class
