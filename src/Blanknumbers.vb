@@ -29,6 +29,8 @@ Public Class Blanknumbers
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         If yes.Checked = True Then
             remove_blanks = True
+        Else
+            remove_blanks = False
         End If
         Me.Hide()
         Dim next1 As New donotremove1
