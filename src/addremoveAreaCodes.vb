@@ -98,7 +98,7 @@ finished:
         End If
 
         Dim filename As String = OpenFileDialog1.FileName
-        Dim errors() As String = Split(filename, "\")
+        Dim errors() As String = Split(filename, Path.DirectorySeparatorChar)
         Dim folderPath As String
         Dim shortname As String
         Dim j As Integer
@@ -355,7 +355,7 @@ finishedreading:
             Dim areacodefile As String
             Dim arraydata() As String
 
-            loadedACArray = phonenumbers.getLoadedareacodes()
+            phonenumbers.getloadedAreaCodes(loadedACArray)
 
             For i = 0 To numberOfLoadedAC - 1
                 If Not loadedACArray(loadedAC(i)) Then
