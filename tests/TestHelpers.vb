@@ -1,5 +1,3 @@
-Imports System.Linq
-
 ' The program keeps its area codes, wizard choices and registration in modules, so no two tests run at once.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 

@@ -1,5 +1,3 @@
-Imports System.Linq
-Imports System.Data
 ''' <summary>
 ''' Opening a sheet, the removal wizard and Save, on a worksheet opened as the main window opens
 ''' one.
