@@ -30,8 +30,10 @@ Public Class NumberOperations
     Public Function addPhoneNumber(ByVal ac As Integer, ByVal local As Long) As Short
 
         ' add a phone nuber its area code - housekeeping
-        If areacodes(ac) = True And checkValidityOfNumber(ac) = True And checkValidityOfNumber(local) = True Then
-            phoneNumbers(ac).Add(local)
+        If checkValidityOfNumber(ac) = True AndAlso areacodes(ac) = True And checkValidityOfNumber(local) = True Then
+            ' checkNumber finds numbers with BinarySearch, so each goes in at its place in ascending order.
+            Dim place As Integer = phoneNumbers(ac).BinarySearch(local)
+            phoneNumbers(ac).Insert(If(place < 0, Not place, place), local)
             addPhoneNumber = 1
         Else
             addPhoneNumber = 0
@@ -40,7 +42,7 @@ Public Class NumberOperations
     End Function
 
     Public Function removeAreaCode(ByVal ac As Integer) As Short
-        If areacodes(ac) = True And checkValidityOfNumber(ac) = True Then
+        If checkValidityOfNumber(ac) = True AndAlso areacodes(ac) = True Then
             areacodes(ac) = False
             areacodeDate(ac) = Nothing
             phoneNumbers(ac).Clear()
@@ -52,7 +54,7 @@ Public Class NumberOperations
     End Function
 
     Public Function removePhoneNumber(ByVal ac As Integer, ByVal n As Long) As Short
-        If areacodes(ac) = True And checkValidityOfNumber(ac) = True And checkValidityOfNumber(n) = True Then
+        If checkValidityOfNumber(ac) = True AndAlso areacodes(ac) = True And checkValidityOfNumber(n) = True Then
             phoneNumbers(ac).Remove(n)
             removePhoneNumber = 1
         Else
@@ -61,7 +63,7 @@ Public Class NumberOperations
     End Function
 
     Public Function checkNumber(ByVal ac As Integer, ByVal n As Long) As Short
-        If areacodes(ac) = True And checkValidityOfNumber(ac) = True And checkValidityOfNumber(n) = True Then
+        If checkValidityOfNumber(ac) = True AndAlso areacodes(ac) = True And checkValidityOfNumber(n) = True Then
             If phoneNumbers(ac).BinarySearch(n) > -1 Then
                 checkNumber = 1 ' will say it is on the list
             Else

@@ -20,8 +20,10 @@ Public Class AreaCodeTests
         Assert.Equal(0S, ops.addPhoneNumber(212, 555010))
         Assert.Equal(1S, ops.addPhoneNumber(212, 5550100))
         Assert.Equal(1S, ops.addPhoneNumber(212, 5550200))
+        Assert.Equal(1S, ops.addPhoneNumber(212, 5550050))
 
         Assert.Equal(1S, ops.checkNumber(212, 5550100))
+        Assert.Equal(1S, ops.checkNumber(212, 5550050))
         Assert.Equal(0S, ops.checkNumber(212, 5550199))
         Assert.Equal(2S, ops.checkNumber(310, 5550100))
         Assert.Equal(2S, ops.checkNumber(212, 555010))
