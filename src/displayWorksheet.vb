@@ -55,11 +55,12 @@ Public Class displayWorksheet
             Next i
             Do
                 line = str.ReadLine
-                ' An empty line also compares equal to Nothing, so reading stops at the first
-                ' blank line as well as at end of file.
-                If line = Nothing Then Exit Do
+                ' Only the end of file stops reading; a blank line is a row with one empty field.
+                If line Is Nothing Then Exit Do
                 words = Split(line, ",", -1)
                 col = 0
+                ' Each row starts with no fields, so a short row shows no values of the row before.
+                ReDim nwords(255)
 
                 For i = 0 To UBound(words)
 
@@ -72,10 +73,11 @@ Public Class displayWorksheet
                     End If
                     ' A quoted field that held commas was split into pieces, so this piece is
                     ' joined onto the next and checked again. col does not advance while joining.
-                    If fstring = Chr(34) And lstring <> Chr(34) Then
+                    ' A lone quote opens a field; the line's last piece has nothing to join.
+                    If fstring = Chr(34) And (lstring <> Chr(34) Or words(i).Length = 1) And i < UBound(words) Then
                         words(i + 1) = words(i) + "," + words(i + 1)
                     Else
-                        If fstring = Chr(34) Then
+                        If fstring = Chr(34) And lstring = Chr(34) And words(i).Length > 1 Then
                             ' Strips the outer quotes. For example, "a and b" become "a,b" and
                             ' then a,b.
                             nwords(col) = words(i).Substring(1, words(i).Length - 2)
@@ -92,13 +94,15 @@ Public Class displayWorksheet
 
                 WSinterface.add_row(nwords)
 
-            Loop Until line = Nothing
+            Loop Until line Is Nothing
 
             'Load datagrid:
             str.Close()
             WSinterface.link(DataGrid1, 255)
         Catch e2 As Exception
             MessageBox.Show(e2.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If str IsNot Nothing Then str.Close()
         End Try
     End Sub
 

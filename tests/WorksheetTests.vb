@@ -24,17 +24,18 @@ Public Class WorksheetTests
     End Function
 
     Private Function Column(ByVal sheet As DataTable, ByVal number As Integer) As String()
-        Return sheet.Rows.Cast(Of DataRow)().Select(Function(row) CStr(row(number - 1))).ToArray()
+        Return sheet.Rows.Cast(Of DataRow)().Select(Function(row) row(number - 1).ToString()).ToArray()
     End Function
 
     <Fact>
     Public Sub OpeningUnquotesFieldsIntoNumberedColumns()
-        Dim sheet As DataTable = Open("""Smith, John"",""Say """"hi"""""",x", "Doe,plain,y")
+        Dim sheet As DataTable = Open("""Smith, John"",""Say """"hi"""""",x", "Doe,plain,y", "", "Lee")
 
+        ' A blank line is an empty row, and a short row keeps nothing of the rows before.
         Assert.Equal("1", sheet.Columns(0).ColumnName)
-        Assert.Equal({"Smith, John", "Doe"}, Column(sheet, 1))
-        Assert.Equal({"Say ""hi""", "plain"}, Column(sheet, 2))
-        Assert.Equal({"x", "y"}, Column(sheet, 3))
+        Assert.Equal({"Smith, John", "Doe", "", "Lee"}, Column(sheet, 1))
+        Assert.Equal({"Say ""hi""", "plain", "", ""}, Column(sheet, 2))
+        Assert.Equal({"x", "y", "", ""}, Column(sheet, 3))
         Assert.True(IsDBNull(sheet.Rows(0)(3)))
     End Sub
 
