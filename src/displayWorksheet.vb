@@ -132,6 +132,7 @@ Public Class displayWorksheet
         Dim temp4 As String
         Dim fileName As String
         Dim r As Integer
+        Dim blanks As String
 
         SaveFileDialog1.Filter = "Comma Seperated Values (*.csv)|*.csv"
         If SaveFileDialog1.ShowDialog() = DialogResult.Cancel Then Exit Sub
@@ -143,14 +144,18 @@ Public Class displayWorksheet
             temp2 = Me.DataGrid1.DataSource
             For r = 0 To temp2.Rows.Count - 1
                 temp = temp2.Rows(r)
+                blanks = ""
                 For count = 0 To temp2.Columns.Count - 1
-                    ' DBNull cells write nothing at all, not even a separator. Other cells are
-                    ' written quoted, each followed by a comma, so a, b gives "a","b",
+                    ' A DBNull cell's separator is written only before a later value, so values
+                    ' keep their columns and a row ends at its last value. Other cells are
+                    ' written quoted, inner quotes doubled, each followed by a comma, so a, b
+                    ' gives "a","b",
                     If IsDBNull(temp(count)) Then
-                        ' Do Nothing if neccessry
+                        blanks = blanks + ","
                     Else
-                        temp4 = CStr(temp(count))
-                        temp3.Write(Chr(34) + temp4 + Chr(34) + ",")
+                        temp4 = CStr(temp(count)).Replace(Chr(34), Chr(34) & Chr(34))
+                        temp3.Write(blanks + Chr(34) + temp4 + Chr(34) + ",")
+                        blanks = ""
                     End If
                 Next
                 temp3.Write(vbCrLf)
@@ -158,6 +163,8 @@ Public Class displayWorksheet
             temp3.Close()
         Catch e3 As Exception
             MessageBox.Show(e3.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            If temp3 IsNot Nothing Then temp3.Close()
         End Try
     End Sub
 
