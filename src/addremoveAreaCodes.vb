@@ -284,7 +284,7 @@ finishedreading:
             Dim acNumber As Integer = CInt(ac.Substring(0, 3))
             Dim j As Integer = 0
             ' Linear search over loadedAC(0) to loadedAC(999); if the code is absent, j ends at
-            ' 1000 and the shift below runs zero times.
+            ' 1000, the shift below runs zero times and the count stays.
             Do
                 If loadedAC(j) = acNumber Then
                     Exit Do
@@ -296,7 +296,7 @@ finishedreading:
             For i = j To 998
                 loadedAC(i) = loadedAC(i + 1)
             Next
-            If numberOfLoadedAC > 0 Then
+            If j < numberOfLoadedAC Then
                 numberOfLoadedAC = numberOfLoadedAC - 1
             End If
 
@@ -400,14 +400,15 @@ finished:
             Sr.Close()
             If yes Then
                 For i = 0 To k - 1
-                    For j = loadednumbers(i) To numberOfLoadedAC - 1
+                    ' Each earlier removal moved the later codes down one place.
+                    For j = loadednumbers(i) - i To numberOfLoadedAC - 1
                         loadedAC(j) = loadedAC(j + 1)
                     Next
                     numberOfLoadedAC = numberOfLoadedAC - 1
                 Next
             End If
         Catch ex As Exception
-            'lets hope we did everything right!
+            MessageBox.Show(ex.Message, Application.ProductName)
         End Try
 
         'Start Up loading
@@ -454,6 +455,9 @@ finished:
                 fileSw.Close()
             Catch ex As Exception
                 MessageBox.Show(ex.Message, Application.ProductName)
+            Finally
+                If Sr IsNot Nothing Then Sr.Close()
+                If fileSw IsNot Nothing Then fileSw.Close()
             End Try
         End If
 
@@ -490,7 +494,7 @@ finished:
             For k = j To 998
                 loadedAC(k) = loadedAC(k + 1)
             Next
-            If numberOfLoadedAC > 0 Then
+            If j < numberOfLoadedAC Then
                 numberOfLoadedAC = numberOfLoadedAC - 1
             End If
 

@@ -86,6 +86,30 @@ Public Class AreaCodeTests
     End Sub
 
     <Fact>
+    Public Sub OkKeepsOnlyTheCodesItLoadedAndTheirCount()
+        IO.File.WriteAllLines(PoolFile, {"212 x " & Path.Combine(folder, "212_07_05_2026.txt"), "213 x " & Path.Combine(folder, "213_07_05_2026.txt"),
+                                         "214 x " & WriteList(folder, "214_07_05_2026.txt", "5550100")})
+        Using screen As New addremoveAreaCodes
+            screen.Show()
+            screen.btnAddAll.PerformClick()
+            screen.btnOK.PerformClick()
+        End Using
+        Assert.Equal(1, numberOfLoadedAC)
+        Assert.Equal("214", loadedAC(0))
+
+        ' 212 goes to the loaded list and back before OK, so the count stays.
+        Using screen As New addremoveAreaCodes
+            screen.Show()
+            screen.lstavailableareacodes.SelectedIndex = 0
+            screen.btnAdd.PerformClick()
+            screen.lstLoadedNumbers.SelectedIndex = 0
+            screen.btnRemove.PerformClick()
+            screen.btnOK.PerformClick()
+        End Using
+        Assert.Equal(1, numberOfLoadedAC)
+    End Sub
+
+    <Fact>
     Public Sub StartLoadsWhatAutoloadLists()
         Dim list As String = WriteList(folder, "212_07_05_2026.txt", "5550100")
         IO.File.WriteAllLines(AutoloadFile, {"212 05\07\2026 " & list, "213 05\07\2026 " & Path.Combine(folder, "213_07_05_2026.txt")})
