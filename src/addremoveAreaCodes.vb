@@ -120,7 +120,7 @@ finished:
         ' Name format is AreaCode_Day_Month_Year; for "212_5_7_Y.txt" AC is 212, day 5, month 7,
         ' and the year field keeps the rest, here "Y.txt".
         nameParts = Split(shortname, "_")
-        If UBound(nameParts) >= 3 Then
+        If UBound(nameParts) >= 3 AndAlso IsNumeric(nameParts(1)) AndAlso IsNumeric(nameParts(2)) Then
             AC = nameParts(0)
             acMonth = nameParts(2)
             acDay = nameParts(1)
@@ -134,7 +134,7 @@ finished:
         'if numbers aren't double digits, add a zero before
         If acMonth < 10 Then
             ' The month and day comparisons convert the strings to numbers: "5" becomes "05", "12"
-            ' is unchanged; a non-numeric value throws, outside any Try.
+            ' is unchanged; a name whose day or month is not a number was refused above.
             acMonth = "0" + acMonth
         End If
         If acDay < 10 Then
@@ -142,7 +142,7 @@ finished:
         End If
 
         'check to see if AC already in array
-        Dim tempnum As Integer = areaCodesTracker.BinarySearch(AC)
+        Dim tempnum As Integer = areaCodesTracker.IndexOf(AC)
 
         If tempnum >= 0 Then
             If MessageBox.Show(AC + " is already on the list.  Replace with new entry?", "Confirmation", _
@@ -179,6 +179,15 @@ finishedreading:
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
+            'the replaced entry leaves the lists and the tracker, and is unloaded first if it was loaded
+            If lstLoadedNumbers.FindString(AC) >= 0 Then
+                lstLoadedNumbers.SelectedIndex = lstLoadedNumbers.FindString(AC)
+                btnRemove_Click(sender, e)
+            End If
+            If lstavailableareacodes.FindString(AC) >= 0 Then
+                lstavailableareacodes.Items.RemoveAt(lstavailableareacodes.FindString(AC))
+            End If
+            areaCodesTracker.RemoveAt(tempnum)
         End If
 
         'write the new info to the file, save to list tracker, and update list box

@@ -110,6 +110,30 @@ Public Class AreaCodeTests
     End Sub
 
     <Fact>
+    Public Sub AddingToThePoolRefusesBadNamesAndReplacesACode()
+        Using screen As New addremoveAreaCodes
+            screen.Show()
+            Dim add = Function(name As String)
+                          screen.OpenFileDialog1.FileName = WriteList(folder, name, "5550100")
+                          Return Dismissing(AddressOf screen.addToPool.PerformClick)
+                      End Function
+            Assert.Equal({"Open"}, add("214_07_05_2026.txt"))
+            Assert.Equal({"Open"}, add("212_07_05_2026.txt"))
+            Assert.Equal({"Open", "Error"}, add("212_xx_05_2026.txt"))
+            Assert.Equal({"Open", "Confirmation"}, add("212_08_06_2026.txt"))
+            Assert.Equal({"212     006\008\2026.txt", "214     005\007\2026.txt"}, screen.lstavailableareacodes.Items.Cast(Of String)())
+
+            ' A loaded entry that is replaced is unloaded and leaves the loaded list.
+            screen.lstavailableareacodes.SelectedIndex = 0
+            screen.btnAdd.PerformClick()
+            Assert.Equal({"Open", "Confirmation"}, add("212_09_06_2026.txt"))
+            Assert.Empty(screen.lstLoadedNumbers.Items)
+            Assert.Equal({"212     006\009\2026.txt", "214     005\007\2026.txt"}, screen.lstavailableareacodes.Items.Cast(Of String)())
+        End Using
+        Assert.Equal({"212", "214"}, IO.File.ReadAllLines(PoolFile).Select(Function(line) line.Substring(0, 3)))
+    End Sub
+
+    <Fact>
     Public Sub StartLoadsWhatAutoloadLists()
         Dim list As String = WriteList(folder, "212_07_05_2026.txt", "5550100")
         IO.File.WriteAllLines(AutoloadFile, {"212 05\07\2026 " & list, "213 05\07\2026 " & Path.Combine(folder, "213_07_05_2026.txt")})

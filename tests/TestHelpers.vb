@@ -19,6 +19,7 @@ Module TestHelpers
             IO.File.WriteAllText(file, "")
         Next
         phonenumbers = New loadNumbers
+        areaCodesTracker.Clear()
         Array.Clear(loadedAC, 0, loadedAC.Length)
         numberOfLoadedAC = 0
         ' A space in the folder's name, as pool lines split on spaces.
@@ -46,15 +47,16 @@ Module TestHelpers
     End Function
 
     ''' <summary>
-    ''' Runs action, closing each message box it opens; returns their captions.
+    ''' Runs action, answering each message box and file dialog it opens with its default button
+    ''' (OK, Yes or Open); returns their captions.
     ''' </summary>
     Public Function Dismissing(ByVal action As Action) As List(Of String)
         Dim captions As New List(Of String)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm" OrElse f.GetType().Name = "DialogForm").ToList()
                                        captions.Add(box.Text)
-                                       box.Close()
+                                       box.AcceptButton.PerformClick()
                                    Next
                                End Sub
         timer.Start()
