@@ -180,13 +180,13 @@ finishedreading:
                 MessageBox.Show(ex.Message)
             End Try
             'the replaced entry leaves the lists and the tracker, and is unloaded first if it was loaded
-            If lstLoadedNumbers.FindString(AC) >= 0 Then
-                lstLoadedNumbers.SelectedIndex = lstLoadedNumbers.FindString(AC)
+            Dim oldEntry As Integer = lstLoadedNumbers.FindString(AC)
+            If oldEntry >= 0 Then
+                lstLoadedNumbers.SelectedIndex = oldEntry
                 btnRemove_Click(sender, e)
             End If
-            If lstavailableareacodes.FindString(AC) >= 0 Then
-                lstavailableareacodes.Items.RemoveAt(lstavailableareacodes.FindString(AC))
-            End If
+            oldEntry = lstavailableareacodes.FindString(AC)
+            If oldEntry >= 0 Then lstavailableareacodes.Items.RemoveAt(oldEntry)
             areaCodesTracker.RemoveAt(tempnum)
         End If
 

@@ -31,7 +31,7 @@ Public Class loadNumbers
             fields = Split(line, ",")
             If UBound(fields) >= 1 Then numbers.Add(CLng(fields(1)))
         Next
-        ' checkNumber finds numbers with BinarySearch, so they go in in ascending order.
+        ' addPhoneNumber keeps each code's numbers in order; sorted first, each one goes in at the end.
         numbers.Sort()
         For Each number As Long In numbers
             addPhoneNumber(ac, number)
