@@ -34,29 +34,29 @@ Public Class addremoveAreaCodes
 
         Try
             Dim Sr As New StreamReader(APath & areacodepool)
-            Dim tempholder As String
-            Dim x As String
-            Dim areacodes() As String
+            Dim poolLine As String
+            Dim areacode As String
+            Dim fields() As String
 
 readline:
-            tempholder = Sr.ReadLine
+            poolLine = Sr.ReadLine
             ' A blank line compares equal to Nothing in VB, so reading stops at the first blank
             ' line as well as at end of file.
-            If tempholder = Nothing Then
+            If poolLine = Nothing Then
                 GoTo finished
             Else
-                areacodes = Split(tempholder, " ")
-                If UBound(areacodes) >= 1 Then
-                    x = areacodes(0)
-                    acDate = areacodes(1)
-                    lstavailableareacodes.Items.Add(x + "     " + acDate)
-                    areaCodesTracker.Add(x)
+                fields = Split(poolLine, " ")
+                If UBound(fields) >= 1 Then
+                    areacode = fields(0)
+                    acDate = fields(1)
+                    lstavailableareacodes.Items.Add(areacode + "     " + acDate)
+                    areaCodesTracker.Add(areacode)
                 End If
             End If
 
-            ' x keeps the last area code read; if the first line has fewer than two fields, x is
-            ' Nothing and reading stops.
-            If x <> Nothing Then
+            ' areacode keeps the last area code read; if the first line has fewer than two fields,
+            ' it is Nothing and reading stops.
+            If areacode <> Nothing Then
                 GoTo readline
             End If
 finished:
@@ -67,9 +67,7 @@ finished:
             ' exists.
             MessageBox.Show("areacodepool.txt was not found.  Creating new file", "Creating New File", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Try
-                Dim filename As String = "areacodepool.txt"
-                Dim filepath As String = Application.StartupPath & "\Phone Numbers"
-                Dim objWriter As New System.IO.StreamWriter(filepath & "\" & filename)
+                Dim objWriter As New StreamWriter(APath & areacodepool)
                 objWriter.Close()
             Catch exr As Exception
                 MessageBox.Show(exr.Message, exr.Source)
@@ -98,16 +96,16 @@ finished:
         End If
 
         Dim filename As String = OpenFileDialog1.FileName
-        Dim errors() As String = Split(filename, Path.DirectorySeparatorChar)
+        Dim pathParts() As String = Split(filename, Path.DirectorySeparatorChar)
         Dim folderPath As String
         Dim shortname As String
         Dim j As Integer
 
-        If UBound(errors) >= 1 Then
+        If UBound(pathParts) >= 1 Then
             ' Rebuilds the folder with a trailing backslash so shortname is the text after the
             ' last backslash; a name with no backslash is rejected above.
-            For j = 0 To UBound(errors) - 1
-                folderPath = folderPath & errors(j) & "\"
+            For j = 0 To UBound(pathParts) - 1
+                folderPath = folderPath & pathParts(j) & "\"
             Next
             shortname = filename.Substring(folderPath.Length)
         Else
@@ -142,9 +140,9 @@ finished:
         End If
 
         'check to see if AC already in array
-        Dim tempnum As Integer = areaCodesTracker.IndexOf(AC)
+        Dim trackerIndex As Integer = areaCodesTracker.IndexOf(AC)
 
-        If tempnum >= 0 Then
+        If trackerIndex >= 0 Then
             If MessageBox.Show(AC + " is already on the list.  Replace with new entry?", "Confirmation", _
                                MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                 Exit Sub
@@ -187,14 +185,14 @@ finishedreading:
             End If
             oldEntry = lstavailableareacodes.FindString(AC)
             If oldEntry >= 0 Then lstavailableareacodes.Items.RemoveAt(oldEntry)
-            areaCodesTracker.RemoveAt(tempnum)
+            areaCodesTracker.RemoveAt(trackerIndex)
         End If
 
         'write the new info to the file, save to list tracker, and update list box
         lstavailableareacodes.Items.Add(AC + "     " + acMonth + "\" + acDay + "\" + acYear)
         Try
-            Dim filepath2 As String = Application.StartupPath & "\Phone Numbers\areacodepool.txt"
-            Dim Sw As StreamWriter = New StreamWriter(filepath2, True)
+            Dim poolPath As String = Application.StartupPath & "\Phone Numbers\areacodepool.txt"
+            Dim Sw As StreamWriter = New StreamWriter(poolPath, True)
             ' Pool line format read back by Load and btnOK: area code, space, month\day\year,
             ' space, full path.
             Sw.WriteLine(AC + " " + acMonth + "\" + acDay + "\" + acYear + " " + filename)
@@ -202,23 +200,23 @@ finishedreading:
             Sw.Close()
 
             'sort the areacodepool
-            Dim Sr2 As New StreamReader(filepath2)
+            Dim Sr2 As New StreamReader(poolPath)
             Dim sortList As New ArrayList
             Dim i As Integer = 0
             Dim newSw As New StreamWriter(Application.StartupPath & "\temp")
 
-            Dim reader As String
+            Dim poolLine As String
 readerfile:
-            reader = Sr2.ReadLine
-            If reader = Nothing Then
+            poolLine = Sr2.ReadLine
+            If poolLine = Nothing Then
                 GoTo finishedrf
             Else
-                sortList.Add(reader)
+                sortList.Add(poolLine)
                 i = i + 1
             End If
 
 finishedrf:
-            If reader <> Nothing Then GoTo readerfile
+            If poolLine <> Nothing Then GoTo readerfile
 
             If i > 0 Then
                 ' Lines begin with the three-digit area code, so sorting whole lines orders the
@@ -230,8 +228,8 @@ finishedrf:
                 newSw.Close()
                 Sr2.Close()
 
-                Kill(filepath2)
-                Rename(Application.StartupPath & "\temp", filepath2)
+                Kill(poolPath)
+                Rename(Application.StartupPath & "\temp", poolPath)
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, ex.Source, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -358,11 +356,11 @@ finishedreading:
             ' Indexed by area code number 0 to 999; True where phonenumbers already holds that
             ' code.
             Dim loadedACArray(999) As Boolean
-            Dim loadednumbers(999) As Integer
-            Dim yes As Boolean
+            Dim failedIndexes(999) As Integer
+            Dim loadFailed As Boolean
             Dim k As Integer
-            Dim areacodefile As String
-            Dim arraydata() As String
+            Dim poolLine As String
+            Dim fields() As String
 
             phonenumbers.getloadedAreaCodes(loadedACArray)
 
@@ -371,32 +369,32 @@ finishedreading:
                     ' Sr is never rewound, so each search resumes where the previous one stopped
                     ' in the pool file.
                     Do
-                        areacodefile = Sr.ReadLine
-                        If areacodefile = Nothing Then
+                        poolLine = Sr.ReadLine
+                        If poolLine = Nothing Then
                             GoTo finished
                         Else
-                            arraydata = Split(areacodefile, " ")
-                            areacode = arraydata(0)
+                            fields = Split(poolLine, " ")
+                            areacode = fields(0)
                         End If
 finished:
-                    Loop Until areacode = loadedAC(i) Or areacodefile = Nothing
+                    Loop Until areacode = loadedAC(i) Or poolLine = Nothing
 
                     ' Pool lines are "AC date path", and a path with spaces splits into extra
                     ' fields; this rejoins fields 3 onward into field 2, so "212 x C:\My
                     ' Lists\f.txt" yields "C:\My Lists\f.txt".
-                    If UBound(arraydata) > 2 Then 'combine into folder:filename string
-                        For indexprint = 3 To UBound(arraydata)
-                            arraydata(2) = arraydata(2) & " " & arraydata(indexprint)
+                    If UBound(fields) > 2 Then 'combine into folder:filename string
+                        For fieldIndex = 3 To UBound(fields)
+                            fields(2) = fields(2) & " " & fields(fieldIndex)
                         Next
                     End If
 
-                    phonenumbers.FileName = arraydata(2)
+                    phonenumbers.FileName = fields(2)
 
                     ' A result of 0 records index i so the shift loop below drops that code from
                     ' loadedAC.
                     If phonenumbers.load() = 0 Then
-                        yes = True
-                        loadednumbers(k) = i : k = k + 1
+                        loadFailed = True
+                        failedIndexes(k) = i : k = k + 1
                     End If
                 End If
                 ' With 8 codes, i = 2 sets 25; the last pass sets 88, not 100. The loop only runs
@@ -407,10 +405,10 @@ finished:
                 Application.DoEvents()
             Next
             Sr.Close()
-            If yes Then
+            If loadFailed Then
                 For i = 0 To k - 1
                     ' Each earlier removal moved the later codes down one place.
-                    For j = loadednumbers(i) - i To numberOfLoadedAC - 1
+                    For j = failedIndexes(i) - i To numberOfLoadedAC - 1
                         loadedAC(j) = loadedAC(j + 1)
                     Next
                     numberOfLoadedAC = numberOfLoadedAC - 1
@@ -425,8 +423,8 @@ finished:
             Dim f As FileInfo
             Dim autoloadLines As ArrayList
             Dim Sr As StreamReader
-            Dim filedata As String
-            Dim checkdata As String
+            Dim loadedCode As String
+            Dim poolLine As String
             Dim fileSw As StreamWriter
 
             Try
@@ -440,26 +438,26 @@ finished:
                     f.Delete()
                 End If
                 fileSw = f.CreateText
-                For frstidx = 0 To lstLoadedNumbers.Items.Count - 1
-                    filedata = lstLoadedNumbers.Items.Item(frstidx)
-                    filedata = filedata.Substring(0, 3)
+                For index = 0 To lstLoadedNumbers.Items.Count - 1
+                    loadedCode = lstLoadedNumbers.Items.Item(index)
+                    loadedCode = loadedCode.Substring(0, 3)
                     ' Sr is not rewound between codes, so this forward scan relies on
                     ' lstLoadedNumbers (Sorted) and the pool file both being in area-code order.
                     Do
-                        checkdata = Sr.ReadLine
+                        poolLine = Sr.ReadLine
                         ' If a code is absent from the pool, ReadLine returns Nothing at end of
                         ' file and Substring throws; the Catch below shows that message.
-                        If checkdata.Substring(0, 3) = filedata Then
-                            autoloadLines.Add(checkdata)
+                        If poolLine.Substring(0, 3) = loadedCode Then
+                            autoloadLines.Add(poolLine)
                             Exit Do
                         End If
-                    Loop Until checkdata = Nothing
+                    Loop Until poolLine = Nothing
 
                 Next
                 Sr.Close()
                 autoloadLines.Sort()
-                For frstidx = 0 To autoloadLines.Count - 1
-                    fileSw.WriteLine(autoloadLines.Item(frstidx))
+                For index = 0 To autoloadLines.Count - 1
+                    fileSw.WriteLine(autoloadLines.Item(index))
                 Next
                 fileSw.Close()
             Catch ex As Exception
