@@ -31,21 +31,17 @@ Public Class displayWorksheet
         End Get
     End Property
     Private Sub displayWorksheet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim str As System.IO.StreamReader
+        Dim reader As System.IO.StreamReader
         Dim line As String
         Dim words() As String
         Dim nwords() As String
         Dim col As Integer
-        Dim fstring As String
-        Dim lstring As String
+        Dim firstChar As String
+        Dim lastChar As String
         Dim i As Integer
-        Dim word As String
 
         Try
-            str = New System.IO.StreamReader(m_file)
-            ' Holds at most 256 fields per row, matching the 256 grid columns added below and the
-            ' cap of 256 fields per row.
-            ReDim nwords(255)
+            reader = New System.IO.StreamReader(m_file)
             Me.Text = m_file + " - " + Application.ProductName
 
 
@@ -54,7 +50,7 @@ Public Class displayWorksheet
                 WSinterface.add_column(i)
             Next i
             Do
-                line = str.ReadLine
+                line = reader.ReadLine
                 ' Only the end of file stops reading; a blank line is a row with one empty field.
                 If line Is Nothing Then Exit Do
                 words = Split(line, ",", -1)
@@ -65,28 +61,27 @@ Public Class displayWorksheet
                 For i = 0 To UBound(words)
 
                     If words(i).Length <> 0 Then
-                        fstring = words(i).Substring(0, 1)
-                        lstring = words(i).Substring(words(i).Length - 1, 1)
+                        firstChar = words(i).Substring(0, 1)
+                        lastChar = words(i).Substring(words(i).Length - 1, 1)
                     Else
-                        fstring = Nothing
-                        lstring = Nothing
+                        firstChar = Nothing
+                        lastChar = Nothing
                     End If
                     ' A quoted field that held commas was split into pieces, so this piece is
                     ' joined onto the next and checked again. col does not advance while joining.
                     ' A lone quote opens a field; the line's last piece has nothing to join.
-                    If fstring = Chr(34) And (lstring <> Chr(34) Or words(i).Length = 1) And i < UBound(words) Then
+                    If firstChar = Chr(34) And (lastChar <> Chr(34) Or words(i).Length = 1) And i < UBound(words) Then
                         words(i + 1) = words(i) + "," + words(i + 1)
                     Else
-                        If fstring = Chr(34) And lstring = Chr(34) And words(i).Length > 1 Then
+                        If firstChar = Chr(34) And lastChar = Chr(34) And words(i).Length > 1 Then
                             ' Strips the outer quotes. For example, "a and b" become "a,b" and
                             ' then a,b.
                             nwords(col) = words(i).Substring(1, words(i).Length - 2)
                         Else
                             nwords(col) = words(i)
                         End If
-                        word = Chr(34) & Chr(34)
                         ' A doubled quote inside a field becomes a single quote.
-                        nwords(col) = nwords(col).Replace(word, Chr(34))
+                        nwords(col) = nwords(col).Replace(Chr(34) & Chr(34), Chr(34))
                         col = col + 1
                         If col = 256 Then Exit For
                     End If
@@ -97,12 +92,12 @@ Public Class displayWorksheet
             Loop Until line Is Nothing
 
             'Load datagrid:
-            str.Close()
+            reader.Close()
             WSinterface.link(DataGrid1, 255)
-        Catch e2 As Exception
-            MessageBox.Show(e2.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            If str IsNot Nothing Then str.Close()
+            If reader IsNot Nothing Then reader.Close()
         End Try
     End Sub
 
@@ -125,11 +120,11 @@ Public Class displayWorksheet
             Exit Sub
         End If
 
-        Dim temp3 As System.IO.StreamWriter
+        Dim writer As System.IO.StreamWriter
         Dim count As Integer
-        Dim temp2 As DataTable
-        Dim temp As DataRow
-        Dim temp4 As String
+        Dim sheet As DataTable
+        Dim row As DataRow
+        Dim value As String
         Dim fileName As String
         Dim r As Integer
         Dim blanks As String
@@ -140,31 +135,31 @@ Public Class displayWorksheet
 
 
         Try
-            temp3 = New System.IO.StreamWriter(fileName)
-            temp2 = Me.DataGrid1.DataSource
-            For r = 0 To temp2.Rows.Count - 1
-                temp = temp2.Rows(r)
+            writer = New System.IO.StreamWriter(fileName)
+            sheet = Me.DataGrid1.DataSource
+            For r = 0 To sheet.Rows.Count - 1
+                row = sheet.Rows(r)
                 blanks = ""
-                For count = 0 To temp2.Columns.Count - 1
+                For count = 0 To sheet.Columns.Count - 1
                     ' A DBNull cell's separator is written only before a later value, so values
                     ' keep their columns and a row ends at its last value. Other cells are
                     ' written quoted, inner quotes doubled, each followed by a comma, so a, b
                     ' gives "a","b",
-                    If IsDBNull(temp(count)) Then
+                    If IsDBNull(row(count)) Then
                         blanks = blanks + ","
                     Else
-                        temp4 = CStr(temp(count)).Replace(Chr(34), Chr(34) & Chr(34))
-                        temp3.Write(blanks + Chr(34) + temp4 + Chr(34) + ",")
+                        value = CStr(row(count)).Replace(Chr(34), Chr(34) & Chr(34))
+                        writer.Write(blanks + Chr(34) + value + Chr(34) + ",")
                         blanks = ""
                     End If
                 Next
-                temp3.Write(vbCrLf)
+                writer.Write(vbCrLf)
             Next
-            temp3.Close()
-        Catch e3 As Exception
-            MessageBox.Show(e3.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            writer.Close()
+        Catch ex As Exception
+            MessageBox.Show(ex.Message, Application.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            If temp3 IsNot Nothing Then temp3.Close()
+            If writer IsNot Nothing Then writer.Close()
         End Try
     End Sub
 
