@@ -20,9 +20,9 @@ Public Class Blanknumbers
 
 
     Private Sub btnBack_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBack.Click
-        Dim b As New CellLocation
+        Dim back As New CellLocation
         Me.Hide()
-        b.Show()
+        back.Show()
         Me.Close()
     End Sub
 
@@ -33,8 +33,8 @@ Public Class Blanknumbers
             remove_blanks = False
         End If
         Me.Hide()
-        Dim next1 As New donotremove1
-        next1.Show()
+        Dim nextStep As New donotremove1
+        nextStep.Show()
         Me.Close()
     End Sub
 End Class

@@ -22,11 +22,11 @@ Public Class CellLocation
                 MessageBox.Show("You must select a valid column!", "Invalid Columns Selected", MessageBoxButtons.OK)
                 Exit Sub
             End If
-            accell = Convert.ToInt32(areacode.Value) 'convert value to integer
-            phonecell = Convert.ToInt32(phonenumber.Value) 'convert value to integer
+            accell = areacode.Value
+            phonecell = phonenumber.Value
             Me.Hide()
-            Dim next1 As New Blanknumbers
-            next1.Show()
+            Dim nextStep As New Blanknumbers
+            nextStep.Show()
             Me.Close()
         Else
             'if separate area code and phone number columns
@@ -34,11 +34,11 @@ Public Class CellLocation
                 MessageBox.Show("You must select a valid column!", "Invalid Columns Selected", MessageBoxButtons.OK)
                 Exit Sub
             End If
-            accell = Convert.ToInt32(areacode.Value) 'convert value to integer
-            phonecell = Convert.ToInt32(phonenumber.Value) 'convert value to integer
+            accell = areacode.Value
+            phonecell = phonenumber.Value
             Me.Hide()
-            Dim next2 As New Blanknumbers
-            next2.Show()
+            Dim nextStep As New Blanknumbers
+            nextStep.Show()
             Me.Close()
 
         End If
