@@ -12,7 +12,6 @@ Public Class NumberOperations
         End If
 
 
-        ' irc
         If areacodes(ac) = False Then
             ' A loaded area code keeps its first list and date, so adding it again returns 0.
             phoneNumbers(ac) = New ArrayList
@@ -20,7 +19,6 @@ Public Class NumberOperations
             areacodeDate(ac) = d
             addAreaCode = 1
         Else
-            ' irc
             addAreaCode = 0
         End If
 
