@@ -16,8 +16,8 @@ Public Class DNCoptionsAreaCodeCell
     End Sub
 
     Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
-        Dim celllocate As New CellLocation
-        celllocate.Show()
+        Dim nextStep As New CellLocation
+        nextStep.Show()
         Me.Close()
     End Sub
 
